@@ -33,6 +33,7 @@ Partial Public Class Menu
         If ask = MsgBoxResult.No Then
             e.Cancel = True
         Else
+            RemoveHandler MyBase.Closing, AddressOf Menu_Closing
             Application.Exit()
         End If
     End Sub 'Menu_Closing
