@@ -29,8 +29,7 @@ Partial Public Class Menu
     ''' </summary>
     Private Sub Menu_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ask = MessageBox.Show("Are You Sure Want To Exit ?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        ' DialogResult.No and MsgBoxResult.No share the value 7, so this comparison matches.
-        If ask = MsgBoxResult.No Then
+        If ask = DialogResult.No Then
             e.Cancel = True
         Else
             RemoveHandler MyBase.Closing, AddressOf Menu_Closing
